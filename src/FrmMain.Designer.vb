@@ -187,6 +187,8 @@ Partial Class FrmMain
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.Purple
         Me.ClientSize = New System.Drawing.Size(638, 291)
+        Me.Controls.Add(Me.radioButton2)
+        Me.Controls.Add(Me.radioButton1)
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.flowLayoutPanel1)
