@@ -47,6 +47,7 @@ Public Class FrmMain
                 lst.Add(reader.GetAttribute("url").Trim())
             End If
         End While
+        reader.Close()
         Return lst
     End Function
     Private Sub loadIconsFromWeb(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
