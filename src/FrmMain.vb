@@ -104,7 +104,7 @@ Public Class FrmMain
                 End If
 
                 errors = errors + 1
-            Catch generatedExceptionName As Exception
+            Catch ex As Exception
                 ''Do nothing. In case of any error while Downloading the images we just pass
                 ''This should not break the complete icon-list download procedure
                 ''The exceptions can just be discarded
@@ -165,7 +165,7 @@ Public Class FrmMain
             ' DownloadData blocks until the whole file arrives, so this is only called from the
             ' background worker.
             downloadedimage = byteArrayToImage(client.DownloadData(url))
-        Catch generatedExceptionName As Exception
+        Catch ex As Exception
             ''do nothing, just suppressing the exception
         End Try
         Return downloadedimage
@@ -211,7 +211,7 @@ Public Class FrmMain
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         System.Diagnostics.Process.Start("www.smilegallery.example")
     End Sub
-    Private Sub Button2_Click_2(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Form2.Show()
     End Sub
     Public Sub New()
