@@ -171,12 +171,10 @@ Public Class FrmMain
         Return downloadedimage
     End Function
     Private Function byteArrayToImage(ByVal byteArrayIn As Byte()) As Image
-        Dim downloadedImage As Image = Nothing
         ' The stream is left open because Image.FromStream needs its stream for as long as the
         ' image is used.
         Dim ms As New MemoryStream(byteArrayIn)
-        downloadedImage = System.Drawing.Image.FromStream(ms)
-        Return downloadedImage
+        Return System.Drawing.Image.FromStream(ms)
     End Function
     Private Sub updateStatus(ByVal statMessage As String, ByVal percentProgress As Integer)
         If statMessage Is Nothing Then
