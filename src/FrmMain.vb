@@ -55,8 +55,8 @@ Public Class FrmMain
         Dim worker As System.ComponentModel.BackgroundWorker = TryCast(sender, System.ComponentModel.BackgroundWorker)
         ' With no URLs the loop body never runs, so this total is never used as a divisor.
         Dim total As Integer = urlList.Count
-        Dim loaded As Integer = 0
-        Dim errors As Integer = 0
+        Dim processed As Integer = 0
+        Dim added As Integer = 0
         ''looping through each url in the URL list collection
         For Each iconUrl As String In urlList
             Try
@@ -72,9 +72,9 @@ Public Class FrmMain
                 Dim downloadedImage As Image = Me.downloadIcon(iconUrl)
                 ' The count goes up before the Nothing check, so failed downloads still move the
                 ' bar and the last URL reports 100.
-                loaded = loaded + 1
-                ' For example, 3 of 8 loaded gives 300 / 8 = 37.5, which CInt rounds to 38.
-                BackgroundWorker1.ReportProgress(CInt((loaded * 100) / total), errors)
+                processed = processed + 1
+                ' For example, 3 of 8 processed gives 300 / 8 = 37.5, which CInt rounds to 38.
+                BackgroundWorker1.ReportProgress(CInt((processed * 100) / total), added)
 
                 ''in case any error occurs while downloading the image, we just continue to the next icon.
                 If downloadedImage Is Nothing Then
@@ -103,7 +103,7 @@ Public Class FrmMain
                     Me.addIconImage(clbl)
                 End If
 
-                errors = errors + 1
+                added = added + 1
             Catch ex As Exception
                 ''Do nothing. In case of any error while Downloading the images we just pass
                 ''This should not break the complete icon-list download procedure
@@ -112,7 +112,7 @@ Public Class FrmMain
 
         Next
 
-        e.Result = errors
+        e.Result = added
     End Sub
     Private Sub addIconImage(ByVal cntrl As Label)
         Me.flowLayoutPanel1.Controls.Add(cntrl)
