@@ -52,7 +52,6 @@ Public Class FrmMain
     End Function
     Private Sub loadIconsFromWeb(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
         Dim urlList As List(Of String) = TryCast(e.Argument, List(Of String))
-        Dim worker As System.ComponentModel.BackgroundWorker = TryCast(sender, System.ComponentModel.BackgroundWorker)
         ' With no URLs the loop body never runs, so this total is never used as a divisor.
         Dim total As Integer = urlList.Count
         Dim processed As Integer = 0
