@@ -20,10 +20,10 @@ Public Class FrmMain
         Me.loadIconsFromWeb(sender, e)
     End Sub
     Private Sub BackgroundWorker1_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorker1.ProgressChanged
-        Me.updateStatus(("Loading Art... [ " & CStr(e.UserState) & " ]"), e.ProgressPercentage)
+        Me.updateStatus("Loading Art... [ " & CStr(e.UserState) & " ]", e.ProgressPercentage)
     End Sub
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
-        Me.updateStatus((CStr(e.Result) & " Graphics Loaded."), 100)
+        Me.updateStatus(CStr(e.Result) & " Graphics Loaded.", 100)
     End Sub
     Private Function getIconList() As List(Of String)
         Dim lst As New List(Of String)
