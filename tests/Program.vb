@@ -16,6 +16,10 @@ Friend Module Program
         Dim app As Object = Activator.CreateInstance(GetType(FrmMain).Assembly.GetType("SmileyAppVB.My.MyApplication"))
         app.GetType().GetMethod("OnCreateMainForm", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(app, Nothing)
         Dim form As FrmMain = app.GetType().GetProperty("MainForm", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(app)
+        ' Under Mono, Load runs while the window is being created, before the form records its
+        ' thread, so a fast worker could see InvokeRequired false and add a tile from its own
+        ' thread. Creating the window first keeps every tile on this thread.
+        Dim handle As IntPtr = form.Handle
         form.Show()
         Dim status As ToolStripItem = CType(form.Controls("statusStrip1"), StatusStrip).Items("toolStripStatusLabel1")
         Dim deadline As Date = Date.Now.AddSeconds(30)
